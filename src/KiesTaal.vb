@@ -143,8 +143,8 @@ Public Class KiesTaal
             localeLastModified = localFile.LastWriteTime
 
 
-            responeLastModified = DateSerial(Year(responeLastModified), Month(responeLastModified), Day(responeLastModified))
-            localeLastModified = DateSerial(Year(localeLastModified), Month(localeLastModified), Day(localeLastModified))
+            responeLastModified = DateSerial(Year(responeLastModified), Month(responeLastModified), DateAndTime.Day(responeLastModified))
+            localeLastModified = DateSerial(Year(localeLastModified), Month(localeLastModified), DateAndTime.Day(localeLastModified))
 
             'Local ouder dan server
             If responeLastModified > localeLastModified Then
@@ -169,7 +169,7 @@ Public Class KiesTaal
      "Opnieuw opstarten van de update gaat als volgt:" & vbNewLine & "1.Kies voor vertalen" & vbNewLine & _
      "2.Kies 1 van de 2 registratie mogelijkheden." & vbNewLine & "3.Kies voor gebruik update." & vbNewLine & _
      "4.Klik op de Update knop." & vbNewLine & vbNewLine & "Bij deze update is uw database NIET beschadigd!", MsgBoxStyle.Information, "Update") = MsgBoxResult.Ok Then
-                    AppState.SluitPrograma.Close()
+                    AppState.ActApplication.Close()
                 End If
             Else
                 AppState.GebeurtenisLog_Opslaan("Actuele versie", "Update")

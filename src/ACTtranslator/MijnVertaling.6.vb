@@ -102,7 +102,7 @@ Namespace ACTtranslator
 
 		Private Sub ProcessControls()
 			RegSortingFieldName = StringResources.bytf(-1247053212)
-			For Each ctl As System.Windows.Forms.Control In CType(AppState.ak, System.Windows.Forms.Control).Controls
+			For Each ctl As System.Windows.Forms.Control In CType(AppState.ActApplication, System.Windows.Forms.Control).Controls
 				TranslateControl(ctl)
 			Next
 
@@ -188,14 +188,14 @@ Namespace ACTtranslator
 			If Not objIsolatedStorageStream Is Nothing Then
 				If objIsolatedStorageStream.Length > 0 Then
 					Try
-						AppState.ah = formatter.Deserialize(objIsolatedStorageStream)
+						AppState.LicenseData = formatter.Deserialize(objIsolatedStorageStream)
 					Catch
 					End Try
 				End If
 			End If
 
 			objIsolatedStorageStream.Close()
-			If AppState.ah Is Nothing Then
+			If AppState.LicenseData Is Nothing Then
 
 				'of eerder opgeslagen in AppData
 				Dim thisApppath As String = GetStoreUserName()
@@ -208,19 +208,19 @@ Namespace ACTtranslator
 					If Not strStream Is Nothing Then
 						If strStream.Length > 0 Then
 							Try
-								AppState.ah = formatter.Deserialize(strStream)
+								AppState.LicenseData = formatter.Deserialize(strStream)
 							Catch
 							End Try
 						End If
 					End If
 					strStream.Close()
 				Else
-					AppState.ah = New Hashtable
+					AppState.LicenseData = New Hashtable
 				End If
 
 			End If
 
-			Return AppState.ah
+			Return AppState.LicenseData
 
 		End Function
 #End Region
@@ -275,7 +275,7 @@ Namespace ACTtranslator
 			Dim thisVersion As String = ReadActiveUserName()
 
 			Dim url As String = StringResources.bytf(-1247056188)
-			url = url & StringResources.bytf(-1247056073) & AppState.ah(StringResources.bytf(-1247054879))
+			url = url & StringResources.bytf(-1247056073) & AppState.LicenseData(StringResources.bytf(-1247054879))
 			url = url & StringResources.bytf(-1247056125) & lastver
 			url = url & StringResources.bytf(-1247056111) & CustomerName
 			url = url & StringResources.bytf(-1247056025) & ThisRegNr
@@ -289,17 +289,17 @@ Namespace ACTtranslator
 			url = url & StringResources.bytf(-1247055889) & RegVia
 			url = url & StringResources.bytf(-1247055878) & ProductKey
 
-			If AppState.ah(StringResources.bytf(-1247053990)) <> String.Empty Then
-				url = url & StringResources.bytf(-1247055931) & AppState.ah(StringResources.bytf(-1247053990))
+			If AppState.LicenseData(StringResources.bytf(-1247053990)) <> String.Empty Then
+				url = url & StringResources.bytf(-1247055931) & AppState.LicenseData(StringResources.bytf(-1247053990))
 			End If
 
 			If Not IdNr = String.Empty Then
 				url = url & StringResources.bytf(-1247055910) & IdNr
-				AppState.ah(StringResources.bytf(-1247054853)) = IdNr
+				AppState.LicenseData(StringResources.bytf(-1247054853)) = IdNr
 			End If
-			AppState.ah(StringResources.bytf(-1247053966)) = ThisRegNr
+			AppState.LicenseData(StringResources.bytf(-1247053966)) = ThisRegNr
 
-			SaveSettings(AppState.ah)
+			SaveSettings(AppState.LicenseData)
 
 			Dim uriString As New Uri(url)
 
@@ -322,15 +322,15 @@ Namespace ACTtranslator
 						Dim strResponse As String = responseReader.ReadToEnd()
 						If Mid(RegistrationKey, 1, 1) = Mid(strResponse, 3, 1) And Not Mid(strResponse, 1, 4) = StringResources.bytf(-1247054950) Then
 							IsRegistered = True
-							AppState.ah(StringResources.bytf(-1247054897)) = Mid(strResponse, 1, 9)
-							AppState.ah(StringResources.bytf(-1247055838)) = True
-							SaveSettings(AppState.ah)
+							AppState.LicenseData(StringResources.bytf(-1247054897)) = Mid(strResponse, 1, 9)
+							AppState.LicenseData(StringResources.bytf(-1247055838)) = True
+							SaveSettings(AppState.LicenseData)
 
 							AppState.an(StringResources.bytf(-1247056852), System.Reflection.Assembly.GetExecutingAssembly.GetName.Name.ToString)
 						Else
 							If Mid(strResponse, 1, 4) = StringResources.bytf(-1247054950) Then
-								AppState.ah(StringResources.bytf(-1247055809)) = True
-								SaveSettings(AppState.ah)
+								AppState.LicenseData(StringResources.bytf(-1247055809)) = True
+								SaveSettings(AppState.LicenseData)
 								AppState.an(StringResources.bytf(-1247056887), System.Reflection.Assembly.GetExecutingAssembly.GetName.Name.ToString)
 							End If
 						End If
@@ -376,15 +376,15 @@ Namespace ACTtranslator
 
 							If Mid(RegistrationKey, 1, 1) = Mid(strunlocked, 3, 1) And Not Mid(strunlocked, 1, 4) = StringResources.bytf(-1247054950) Then
 								IsRegistered = True
-								AppState.ah(StringResources.bytf(-1247054897)) = Mid(strunlocked, 1, 9)
-								AppState.ah(StringResources.bytf(-1247055838)) = True
-								SaveSettings(AppState.ah)
+								AppState.LicenseData(StringResources.bytf(-1247054897)) = Mid(strunlocked, 1, 9)
+								AppState.LicenseData(StringResources.bytf(-1247055838)) = True
+								SaveSettings(AppState.LicenseData)
 								AppState.an(StringResources.bytf(-1247056852), System.Reflection.Assembly.GetExecutingAssembly.GetName.Name.ToString)
 								Return True
 							ElseIf Mid(strunlocked, 1, 4) = StringResources.bytf(-1247054950) Then
 
-								AppState.ah(StringResources.bytf(-1247055809)) = True
-								SaveSettings(AppState.ah)
+								AppState.LicenseData(StringResources.bytf(-1247055809)) = True
+								SaveSettings(AppState.LicenseData)
 
 								AppState.an(StringResources.bytf(-1247056887), System.Reflection.Assembly.GetExecutingAssembly.GetName.Name.ToString)
 								Return False
@@ -410,14 +410,14 @@ Namespace ACTtranslator
 		End Sub
 
 		Private Function CheckTrialExpired(ByVal RegSchermWeergeven As Boolean) As Object
-			InstallDate = AppState.ah(StringResources.bytf(-1247053894))
-			RegistrationKey = AppState.ah(StringResources.bytf(-1247054879))
-			UnlockCode = AppState.ah(StringResources.bytf(-1247054897))
+			InstallDate = AppState.LicenseData(StringResources.bytf(-1247053894))
+			RegistrationKey = AppState.LicenseData(StringResources.bytf(-1247054879))
+			UnlockCode = AppState.LicenseData(StringResources.bytf(-1247054897))
 
 			If RegSchermWeergeven Then
-				trialPeriod = Val(AppState.ah(StringResources.bytf(-1247053943)) + 1)
-				AppState.ah(StringResources.bytf(-1247053943)) = trialPeriod
-				SaveSettings(AppState.ah)
+				trialPeriod = Val(AppState.LicenseData(StringResources.bytf(-1247053943)) + 1)
+				AppState.LicenseData(StringResources.bytf(-1247053943)) = trialPeriod
+				SaveSettings(AppState.LicenseData)
 			End If
 
 			If InstallDate Is Nothing Then
@@ -444,9 +444,9 @@ Namespace ACTtranslator
 
 		Protected Friend Function IsRegVoorDemo(ByVal RegSchermWeergeven As Boolean) As Boolean
 
-			If AppState.ah(StringResources.bytf(-1247055838)) = False Then
+			If AppState.LicenseData(StringResources.bytf(-1247055838)) = False Then
 
-				If AppState.ah(StringResources.bytf(-1247055809)) = True Then
+				If AppState.LicenseData(StringResources.bytf(-1247055809)) = True Then
 
 					If CheckTrialExpired(False) = True Then
 						AppState.an(StringResources.bytf(-1247063397), System.Reflection.Assembly.GetExecutingAssembly.GetName.Name.ToString)
@@ -454,7 +454,7 @@ Namespace ACTtranslator
 						IsDemoTerm = True
 					Else
 						AppState.an(StringResources.bytf(-1247063313), System.Reflection.Assembly.GetExecutingAssembly.GetName.Name.ToString)
-						RegistrationKey = AppState.ah(StringResources.bytf(-1247054879))
+						RegistrationKey = AppState.LicenseData(StringResources.bytf(-1247054879))
 
 						If RegSchermWeergeven Then
 							ShowRegistrationDialog()
@@ -465,23 +465,23 @@ Namespace ACTtranslator
 					End If
 				Else
 
-					If AppState.ah(StringResources.bytf(-1247054879)) <> String.Empty Then
+					If AppState.LicenseData(StringResources.bytf(-1247054879)) <> String.Empty Then
 
 						If CheckTrialExpired(False) = True Then
 							'toegekende tijd nog niet op
 							IsRegistered = True
 							IsDemoTerm = True
-							RegistrationKey = AppState.ah(StringResources.bytf(-1247054879))
+							RegistrationKey = AppState.LicenseData(StringResources.bytf(-1247054879))
 
 							If RegSchermWeergeven Then
 								ShowRegistrationDialog()
 							End If
-						ElseIf AppState.ah(StringResources.bytf(-1247055838)) = False Then
+						ElseIf AppState.LicenseData(StringResources.bytf(-1247055838)) = False Then
 							'toegekende tijd al op
 							IsRegistered = False
 							IsDemoTerm = False
 
-							RegistrationKey = AppState.ah(StringResources.bytf(-1247054879))
+							RegistrationKey = AppState.LicenseData(StringResources.bytf(-1247054879))
 
 							If RegSchermWeergeven Then
 								ShowRegistrationDialog()
@@ -498,11 +498,11 @@ Namespace ACTtranslator
 						Next
 						freshRegCode = Mid(freshRegCode, 1, 4) & StringResources.bytf(-1247063349) & Mid(freshRegCode, 5, 7)
 
-						AppState.ah(StringResources.bytf(-1247053894)) = Format(Now, StringResources.bytf(-1247063416))
-						AppState.ah(StringResources.bytf(-1247054879)) = freshRegCode
+						AppState.LicenseData(StringResources.bytf(-1247053894)) = Format(Now, StringResources.bytf(-1247063416))
+						AppState.LicenseData(StringResources.bytf(-1247054879)) = freshRegCode
 						RegistrationKey = freshRegCode
-						AppState.ah(StringResources.bytf(-1247053943)) = 1
-						SaveSettings(AppState.ah)
+						AppState.LicenseData(StringResources.bytf(-1247053943)) = 1
+						SaveSettings(AppState.LicenseData)
 						IsRegistered = True
 						IsDemoTerm = True
 						If RegSchermWeergeven Then
@@ -522,7 +522,7 @@ Namespace ACTtranslator
 		Private Sub ShowRegistrationDialog()
 
 			If AppState.al Then
-				SaveSettings(AppState.ah)
+				SaveSettings(AppState.LicenseData)
 
 				AppState.an(StringResources.bytf(-1247063341), System.Reflection.Assembly.GetExecutingAssembly.GetName.Name.ToString)
 			Else
@@ -532,27 +532,27 @@ Namespace ACTtranslator
 				Dim dlgResult As System.Windows.Forms.DialogResult = _registrationForm.ShowDialog()
 
 				If Not _registrationForm.ResellerBox.Text = String.Empty Then
-					AppState.ah(StringResources.bytf(-1247053990)) = _registrationForm.ResellerBox.Text
-					SaveSettings(AppState.ah)
+					AppState.LicenseData(StringResources.bytf(-1247053990)) = _registrationForm.ResellerBox.Text
+					SaveSettings(AppState.LicenseData)
 				End If
 
 				If Len(_registrationForm.EmailBox.Text) > 5 Then
 
 					If SendRegistrationRequest(_registrationForm.EmailBox.Text, True, _registrationForm.InvoiceNumberBox.Text) = True Then
-						AppState.ah(StringResources.bytf(-1247053966)) = _registrationForm.EmailBox.Text
-						SaveSettings(AppState.ah)
+						AppState.LicenseData(StringResources.bytf(-1247053966)) = _registrationForm.EmailBox.Text
+						SaveSettings(AppState.LicenseData)
 
 					End If
 				ElseIf Len(bewaarGekozenRegCode) > 5 Then
 
 					If SendRegistrationRequest(bewaarGekozenRegCode, True, _registrationForm.InvoiceNumberBox.Text) Then
-						AppState.ah(StringResources.bytf(-1247063295)) = bewaarGekozenRegCode
-						SaveSettings(AppState.ah)
+						AppState.LicenseData(StringResources.bytf(-1247063295)) = bewaarGekozenRegCode
+						SaveSettings(AppState.LicenseData)
 					End If
 				Else
 					If SendRegistrationRequest(_registrationForm.ResellerBox.Text, True, _registrationForm.InvoiceNumberBox.Text) = True Then
-						AppState.ah(StringResources.bytf(-1247053990)) = _registrationForm.ResellerBox.Text
-						SaveSettings(AppState.ah)
+						AppState.LicenseData(StringResources.bytf(-1247053990)) = _registrationForm.ResellerBox.Text
+						SaveSettings(AppState.LicenseData)
 					Else
 						SendRegistrationRequest(String.Empty, True, String.Empty)
 					End If

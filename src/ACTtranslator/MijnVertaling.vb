@@ -49,7 +49,7 @@ Partial Public Class MijnVertaling
     Private Sub TranslateAllControls()
         Dim item As Object
 
-        For Each item In CType(AppState.ak, Control).Controls
+        For Each item In CType(AppState.ActApplication, Control).Controls
             TranslateControl(item)
         Next
     End Sub
@@ -202,7 +202,7 @@ Partial Public Class MijnVertaling
             ' The current view name is part of the key, so the same button gets a separate entry
             ' in each view. For example, view "Contacts", prefix "Main" and item "btnNew" give
             ' "ContactsMainbtnNew".
-            Dim tbref As String = AppState.ak.CurrentViewName & prefix & e.Items.Item(i).Name
+            Dim tbref As String = AppState.ActApplication.CurrentViewName & prefix & e.Items.Item(i).Name
 
             Select Case _applyTranslations
 

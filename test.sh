@@ -1,0 +1,18 @@
+#!/usr/bin/env bash
+# Builds the plug-in, the stand-ins, the host example and the tests, then runs the tests under
+# Mono in a virtual X display, with a fresh home folder for isolated storage and the log.
+set -euo pipefail
+cd "$(dirname "$0")"
+for project in tests/ACTtranslator2011.Tests.vbproj example/HostExample.vbproj; do
+    [ -f "$project" ] && dotnet build "$project" -nologo -v quiet
+done
+runner="${NUGET_PACKAGES:-$HOME/.nuget/packages}/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe"
+home=$(mktemp -d)
+set +e
+HOME="$home" MONO_IOMAP=all xvfb-run -a mono "$runner" tests/bin/Debug/net48/ACTtranslator2011.Tests.dll -parallel none | tee "$home/run.log"
+status=${PIPESTATUS[0]}
+set -e
+# The runner's summary "Total: T, Errors: E, Failed: F, Skipped: S" as a plain closing line.
+sed -n 's/.*Total: \([0-9]*\), Errors: \([0-9]*\), Failed: \([0-9]*\), Skipped: \([0-9]*\).*/\1 \2 \3 \4/p' "$home/run.log" |
+    awk '{ print $1 - $2 - $3 - $4 " passed, " $2 + $3 " failed, " $4 " skipped" }'
+exit "$status"
