@@ -3,9 +3,8 @@
 # Mono in a virtual X display, with a fresh home folder for isolated storage and the log.
 set -euo pipefail
 cd "$(dirname "$0")"
-for project in tests/ACTtranslator2011.Tests.vbproj example/HostExample.vbproj; do
-    [ -f "$project" ] && dotnet build "$project" -nologo -v quiet
-done
+dotnet build tests/ACTtranslator2011.Tests.vbproj -nologo -v quiet
+dotnet build example/HostExample.vbproj -nologo -v quiet
 runner="${NUGET_PACKAGES:-$HOME/.nuget/packages}/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe"
 home=$(mktemp -d)
 set +e

@@ -12,7 +12,7 @@ Partial Public Class MijnVertaling
     Private Function LookupText(ByVal opID As String) As Object
         ' When no case matches, the manager from the previous call is reused. On a first call with
         ' no match it is Nothing and GetString throws.
-        Select Case UCase(eigenTaal)
+        Select Case UCase(RegSortingFieldName)
             Case StringResources.bytf(-1247053293)
                 _resourceManager = p.aocn
             Case StringResources.bytf(-1247053212)
