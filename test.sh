@@ -8,7 +8,7 @@ dotnet build example/HostExample.vbproj -nologo -v quiet
 runner="${NUGET_PACKAGES:-$HOME/.nuget/packages}/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe"
 home=$(mktemp -d)
 set +e
-HOME="$home" MONO_IOMAP=all xvfb-run -a mono "$runner" tests/bin/Debug/net48/ACTtranslator2011.Tests.dll -parallel none | tee "$home/run.log"
+HOME="$home" MONO_IOMAP=all timeout 900 xvfb-run -a mono "$runner" tests/bin/Debug/net48/ACTtranslator2011.Tests.dll -parallel none | tee "$home/run.log"
 status=${PIPESTATUS[0]}
 set -e
 # The runner's summary "Total: T, Errors: E, Failed: F, Skipped: S" as a plain closing line.

@@ -18,3 +18,73 @@ Public Class KiesTaalTests
     End Sub
 
 End Class
+
+Public Class KiesTaalMenuTests
+
+    Private Shared Function OpenActivationDialogs() As lanrinoLogo()
+        Return Application.OpenForms.OfType(Of lanrinoLogo).ToArray()
+    End Function
+
+    ' J6: Registreer opens the activation dialog with its purchase fields hidden.
+    <Fact>
+    Public Sub RegistreerOpensTheActivationDialogWithThePurchaseFieldsHidden()
+        AppState.LicenseData = New Hashtable
+        Using options As New KiesTaal()
+            options.Show()
+            OptionsMenuItem(options, "RegisterToolStripMenuItem").PerformClick()
+            Dim logo As lanrinoLogo = OpenActivationDialogs().Single()
+            For Each hidden As String In {"OptionsGroup", "EmailBox", "InvoiceNumberBox", "ResellerBox", "EmailLabel"}
+                Assert.False(logo.Controls.Find(hidden, True)(0).Visible, hidden)
+            Next
+            logo.Close()
+        End Using
+    End Sub
+
+    ' J7: Info shows the about box; on OK the activation dialog follows only on a trial.
+    <Theory>
+    <InlineData(True, 1)>
+    <InlineData(False, 0)>
+    Public Sub InfoShowsAboutThenTheActivationDialogOnATrial(ByVal onTrial As Boolean, ByVal dialogs As Integer)
+        AppState.LicenseData = New Hashtable
+        AppState.gfsInfo = onTrial
+        Using options As New KiesTaal()
+            options.Show()
+            Dim aboutShown As Boolean = False
+            WhenShown(Of About)(Sub(about)
+                                    aboutShown = True
+                                    about.AcceptButton.PerformClick()
+                                End Sub)
+            OptionsMenuItem(options, "InfoToolStripMenuItem").PerformClick()
+            Assert.True(aboutShown)
+            Assert.Equal(dialogs, OpenActivationDialogs().Length)
+            For Each logo As lanrinoLogo In OpenActivationDialogs()
+                logo.Close()
+            Next
+        End Using
+    End Sub
+
+    ' J8: the update check logs what it found: an older copy on the server, or no connection.
+    <Theory>
+    <InlineData(True, "Update: Actuele versie")>
+    <InlineData(False, "Update: Geen download verbinding met het internet")>
+    Public Sub UpdateLogsWhatTheServerAnswered(ByVal serverRuns As Boolean, ByVal logged As String)
+        Dim copy As String = IO.Path.GetTempFileName()
+        Dim server As New UpdateServer(copy, New Date(2000, 1, 1), 0)
+        server.Start()
+        If Not serverRuns Then server.Stop()
+        Dim usualProxy As Net.IWebProxy = Net.WebRequest.DefaultWebProxy
+        Net.WebRequest.DefaultWebProxy = New Net.WebProxy("127.0.0.1", server.Port)
+        Try
+            Using options As New KiesTaal()
+                options.Show()
+                OptionsMenuItem(options, "UpdatToolStripMenuItem").PerformClick()
+            End Using
+        Finally
+            Net.WebRequest.DefaultWebProxy = usualProxy
+            server.Stop()
+        End Try
+        Dim log As String = IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData), "ACTtranslator2011.log")
+        Assert.EndsWith(logged, IO.File.ReadAllLines(log).Last())
+    End Sub
+
+End Class

@@ -1,6 +1,6 @@
 ''' <summary>
-''' Lets a test go through a modal dialog: once a form of type T shows, the action runs on it and
-''' the form is closed.
+''' Lets a test go through a modal dialog: once a form of type T shows, the action runs on it; the
+''' action ends the dialog.
 ''' </summary>
 Friend Module ModalForms
     Friend Sub WhenShown(Of T As Form)(ByVal action As Action(Of T))
@@ -11,11 +11,15 @@ Friend Module ModalForms
                     If TypeOf open Is T AndAlso open.Visible Then
                         poll.Dispose()
                         action(CType(open, T))
-                        open.Close()
                         Return
                     End If
                 Next
             End Sub
         poll.Start()
     End Sub
+
+    ''' <summary>The item of the options dialog's File menu with this name.</summary>
+    Friend Function OptionsMenuItem(ByVal options As KiesTaal, ByVal name As String) As ToolStripItem
+        Return CType(options.MainMenuStrip.Items(0), ToolStripMenuItem).DropDownItems(name)
+    End Function
 End Module
