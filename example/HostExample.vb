@@ -40,14 +40,12 @@ Module HostExample
         Next
     End Sub
 
-    ''' <summary>The types of the assembly that loaded; an assembly that is no .NET assembly has none.</summary>
+    ''' <summary>The public types of the assembly that could be loaded; here the WPF ones cannot.</summary>
     Private Function PublicTypes(ByVal file As String) As IEnumerable(Of Type)
         Try
             Return Assembly.LoadFrom(file).GetExportedTypes()
         Catch ex As ReflectionTypeLoadException
             Return ex.Types.Where(Function(found) found IsNot Nothing)
-        Catch ex As BadImageFormatException
-            Return New Type() {}
         End Try
     End Function
 

@@ -4,8 +4,6 @@
 Public Class About
     Inherits Form
 
-    Friend WithEvents OkButton As New Button()
-
     Public Sub New()
         Dim assemblyName As System.Reflection.AssemblyName = System.Reflection.Assembly.GetExecutingAssembly.GetName()
         Dim productLabel As New Label()
@@ -13,9 +11,10 @@ Public Class About
         productLabel.Location = New Point(12, 12)
         productLabel.Text = assemblyName.Name & " v" & assemblyName.Version.ToString
 
-        OkButton.Text = "OK"
-        OkButton.DialogResult = DialogResult.OK
-        OkButton.Location = New Point(200, 50)
+        Dim okButton As New Button()
+        okButton.Text = "OK"
+        okButton.DialogResult = DialogResult.OK
+        okButton.Location = New Point(200, 50)
 
         Text = assemblyName.Name
         ClientSize = New Size(280, 85)
@@ -23,9 +22,9 @@ Public Class About
         MaximizeBox = False
         MinimizeBox = False
         StartPosition = FormStartPosition.CenterParent
-        AcceptButton = OkButton
+        AcceptButton = okButton
         Controls.Add(productLabel)
-        Controls.Add(OkButton)
+        Controls.Add(okButton)
     End Sub
 
 End Class

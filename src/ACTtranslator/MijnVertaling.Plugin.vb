@@ -1,5 +1,3 @@
-Imports System.Windows.Forms
-
 Namespace ACTtranslator
 Partial Public Class MijnVertaling
     Implements Act.UI.IPlugin
