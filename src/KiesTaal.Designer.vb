@@ -86,7 +86,7 @@ Partial Class KiesTaal
         Me.RbCh.Size = New System.Drawing.Size(63, 17)
         Me.RbCh.TabIndex = 4
         Me.RbCh.TabStop = True
-        Me.RbCh.Text = "Polish"
+        Me.RbCh.Text = "China"
         Me.RbCh.UseVisualStyleBackColor = True
         '
         'RbGr
@@ -97,7 +97,7 @@ Partial Class KiesTaal
         Me.RbGr.Size = New System.Drawing.Size(54, 17)
         Me.RbGr.TabIndex = 3
         Me.RbGr.TabStop = True
-        Me.RbGr.Text = "China"
+        Me.RbGr.Text = "Greek"
         Me.RbGr.UseVisualStyleBackColor = True
         '
         'RbEs
@@ -120,7 +120,7 @@ Partial Class KiesTaal
         Me.RbRu.Size = New System.Drawing.Size(63, 17)
         Me.RbRu.TabIndex = 1
         Me.RbRu.TabStop = True
-        Me.RbRu.Text = "Greek"
+        Me.RbRu.Text = "Russian"
         Me.RbRu.UseVisualStyleBackColor = True
         '
         'SW
@@ -131,7 +131,7 @@ Partial Class KiesTaal
         Me.SW.Size = New System.Drawing.Size(65, 17)
         Me.SW.TabIndex = 1
         Me.SW.TabStop = True
-        Me.SW.Text = "Czeck"
+        Me.SW.Text = "Swedish"
         Me.SW.UseVisualStyleBackColor = True
         '
         'RbSp
@@ -142,7 +142,7 @@ Partial Class KiesTaal
         Me.RbSp.Size = New System.Drawing.Size(63, 17)
         Me.RbSp.TabIndex = 1
         Me.RbSp.TabStop = True
-        Me.RbSp.Text = "Russian"
+        Me.RbSp.Text = "Slovak"
         Me.RbSp.UseVisualStyleBackColor = True
         '
         'RbPl
@@ -153,7 +153,7 @@ Partial Class KiesTaal
         Me.RbPl.Size = New System.Drawing.Size(53, 17)
         Me.RbPl.TabIndex = 0
         Me.RbPl.TabStop = True
-        Me.RbPl.Text = "Italy"
+        Me.RbPl.Text = "Polish"
         Me.RbPl.UseVisualStyleBackColor = True
         '
         'RbFr
@@ -175,7 +175,7 @@ Partial Class KiesTaal
         Me.DE.Size = New System.Drawing.Size(62, 17)
         Me.DE.TabIndex = 0
         Me.DE.TabStop = True
-        Me.DE.Text = "Dutch"
+        Me.DE.Text = "Duitse"
         Me.DE.UseVisualStyleBackColor = True
         '
         'RbNl
@@ -186,7 +186,7 @@ Partial Class KiesTaal
         Me.RbNl.Size = New System.Drawing.Size(54, 17)
         Me.RbNl.TabIndex = 0
         Me.RbNl.TabStop = True
-        Me.RbNl.Text = "Duitse"
+        Me.RbNl.Text = "Dutch"
         Me.RbNl.UseVisualStyleBackColor = True
         '
         'EN
@@ -263,7 +263,7 @@ Partial Class KiesTaal
         Me.RbCz.Size = New System.Drawing.Size(55, 17)
         Me.RbCz.TabIndex = 4
         Me.RbCz.TabStop = True
-        Me.RbCz.Text = "Slovak"
+        Me.RbCz.Text = "Czeck"
         Me.RbCz.UseVisualStyleBackColor = True
         '
         'KiesTaal

@@ -17,6 +17,24 @@ Public Class KiesTaalTests
         End Using
     End Sub
 
+    ' J5: the language that a radio's label names is the one whose code OK saves.
+    <Theory>
+    <InlineData("Dutch", "NL")>
+    <InlineData("Duitse", "DE")>
+    <InlineData("Polish", "PL")>
+    Public Sub TheLabelledLanguageIsTheOneSaved(ByVal label As String, ByVal code As String)
+        Using first As New KiesTaal()
+            first.Show()
+            first.Controls.Find("groupboxLanguages", True)(0).Controls.OfType(Of RadioButton).Single(Function(radio) radio.Text = label).Checked = True
+            CType(first.Controls.Find("btnOK", True)(0), Button).PerformClick()
+        End Using
+
+        Using second As New KiesTaal()
+            second.Show()
+            Assert.True(CType(second.Controls.Find(code, True)(0), RadioButton).Checked)
+        End Using
+    End Sub
+
 End Class
 
 Public Class KiesTaalMenuTests
