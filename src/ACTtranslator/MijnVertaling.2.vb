@@ -34,6 +34,8 @@ Partial Public Class MijnVertaling
                 key = bovensteDeel & e.Cols(i).Name
             ElseIf e.Cols(i).Caption <> String.Empty Then
                 key = bovensteDeel & e.Cols(i).Caption
+            Else
+                Continue For
             End If
             ' The key is normalized before both recording and lookup, so a recorded key matches
             ' the one looked up later. For example, prefix "Contacts" and column Name "Phone" give
@@ -83,7 +85,8 @@ Partial Public Class MijnVertaling
                         e.Items(i).Text = LookupText(Translate)
                     End If
             End Select
-            ' Only one level of dropdown items is walked below each top-level item.
+            ' Only one level of dropdown items is walked below each top-level menu item.
+            If Not TypeOf e.Items(i) Is ToolStripMenuItem Then Continue For
             menuItemCollection = CType(e.Items(i), ToolStripMenuItem).DropDownItems
 
             For j As Integer = 0 To menuItemCollection.Count - 1
@@ -105,9 +108,11 @@ Partial Public Class MijnVertaling
 
     Private Sub TranslateTabPages(ByVal e As System.Windows.Forms.TabControl)
 
-        ' The key is the parent name, control name and tab text joined, then normalized.
+        ' The key is the parent name, control name and tab text joined, then normalized. A tab
+        ' without a translation keeps its text.
         For Each tabblad As Object In e.TabPages
-            tabblad.Text = LookupText(NormalizeText(e.Parent.Name & e.Name & tabblad.Text))
+            Dim vertaling As String = LookupText(NormalizeText(e.Parent.Name & e.Name & tabblad.Text))
+            If vertaling IsNot Nothing Then tabblad.Text = vertaling
         Next
     End Sub
     ''' <summary>
@@ -141,7 +146,7 @@ Partial Public Class MijnVertaling
                 Dim pic As PendingItemsControl = CType(el, PendingItemsControl)
 
                 Dim inpic = CType(pic.Content, System.Windows.Controls.Grid)
-                For rowcountOrAutosizemode As Integer = 0 To inpic.Children.Count
+                For rowcountOrAutosizemode As Integer = 0 To inpic.Children.Count - 1
                     Dim grp = inpic.Children(rowcountOrAutosizemode)
                     ' A per-child Try keeps one failing child from stopping the remaining
                     ' children.
@@ -371,10 +376,11 @@ Partial Public Class MijnVertaling
                 'Naam van de form
                 Select Case _applyTranslations
                     Case True
-                        RecordEntry(naamsobje, betoverdeController.Text)
+                        RecordEntry("Form" & naamsobje, betoverdeController.Text)
 
                     Case False
-                        ' Form titles are looked up with "Form" in front of the normalized name.
+                        ' Form titles are recorded and looked up with "Form" in front of the
+                        ' normalized name.
                         If LookupText("Form" & naamsobje) IsNot Nothing Then
                             betoverdeController.Text = LookupText("Form" & naamsobje)
                         End If
@@ -417,7 +423,7 @@ Partial Public Class MijnVertaling
                     ' Dispatch is on the full type name string of the WPF root. Content
                     ' translation waits for ContentRendered, or Initialized for AdornerDecorator,
                     ' so ApplyTranslation runs once the window's content exists. Only three dialog
-                    ' types get their Title set right away.
+                    ' types get their Title set right away, where there is a translation for it.
                     Select Case source.RootVisual.ToString
                         Case "Act.UI.Workflow.Dialogs.ACTDelayActivityEditorDialog"
                             obWorkflowControl = source.RootVisual
@@ -427,17 +433,17 @@ Partial Public Class MijnVertaling
                             AddHandler obWorkflowControlx.ContentRendered, AddressOf ApplyTranslation
                         Case "Act.UI.Workflow.Dialogs.SendEmailActivityEditorDialog"
                             obWorkflowControlz = source.RootVisual
-                            obWorkflowControlz.Title = LookupText("Form" & _currentRootName)
+                            If LookupText("Form" & _currentRootName) IsNot Nothing Then obWorkflowControlz.Title = LookupText("Form" & _currentRootName)
 
                             AddHandler obWorkflowControlz.ContentRendered, AddressOf ApplyTranslation
                         Case "Act.UI.Workflow.Dialogs.ScheduleACTActivityEditorDialog"
                             obWorkflowControly = source.RootVisual
-                            obWorkflowControly.Title = LookupText("Form" & _currentRootName)
+                            If LookupText("Form" & _currentRootName) IsNot Nothing Then obWorkflowControly.Title = LookupText("Form" & _currentRootName)
 
                             AddHandler obWorkflowControly.ContentRendered, AddressOf ApplyTranslation
                         Case "Act.UI.Workflow.Dialogs.WorkflowEditorDialog"
                             obWorkflowControlzy = source.RootVisual
-                            obWorkflowControlzy.Title = LookupText("Form" & _currentRootName)
+                            If LookupText("Form" & _currentRootName) IsNot Nothing Then obWorkflowControlzy.Title = LookupText("Form" & _currentRootName)
 
                             AddHandler obWorkflowControlzy.ContentRendered, AddressOf ApplyTranslation
 

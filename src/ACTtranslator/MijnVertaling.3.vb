@@ -87,17 +87,17 @@ Partial Public Class MijnVertaling
                     Case "Act.UI.Workflow.Dialogs.SendEmailActivityEditorDialog"
                         Dim sendDialog As SendEmailActivityEditorDialog = CType(source.RootVisual, SendEmailActivityEditorDialog)
                         ' The title key is a fixed prefix plus the normalized root name.
-                        CType(sendDialog, System.Windows.Window).Title = LookupText("Schedule email: " & _currentRootName)
+                        If LookupText("Schedule email: " & _currentRootName) IsNot Nothing Then CType(sendDialog, System.Windows.Window).Title = LookupText("Schedule email: " & _currentRootName)
                         AddHandler CType(sendDialog, System.Windows.Window).ContentRendered, AddressOf ApplyTranslation
 
                     Case "Act.UI.Workflow.Dialogs.ScheduleACTActivityEditorDialog"
                         Dim scheduleDialog As ScheduleACTActivityEditorDialog = CType(source.RootVisual, ScheduleACTActivityEditorDialog)
-                        CType(scheduleDialog, System.Windows.Window).Title = LookupText("Schedule workflow: " & _currentRootName)
+                        If LookupText("Schedule workflow: " & _currentRootName) IsNot Nothing Then CType(scheduleDialog, System.Windows.Window).Title = LookupText("Schedule workflow: " & _currentRootName)
                         AddHandler CType(scheduleDialog, System.Windows.Window).ContentRendered, AddressOf ApplyTranslation
 
                     Case "Act.UI.Workflow.Dialogs.WorkflowEditorDialog"
                         Dim editorDialog As WorkflowEditorDialog = CType(source.RootVisual, WorkflowEditorDialog)
-                        CType(editorDialog, System.Windows.Window).Title = LookupText("Edit workflow: " & _currentRootName)
+                        If LookupText("Edit workflow: " & _currentRootName) IsNot Nothing Then CType(editorDialog, System.Windows.Window).Title = LookupText("Edit workflow: " & _currentRootName)
                         AddHandler CType(editorDialog, System.Windows.Window).ContentRendered, AddressOf ApplyTranslation
 
                     Case "System.Windows.Documents.AdornerDecorator"
@@ -242,6 +242,7 @@ Partial Public Class MijnVertaling
                     End If
 
                 ElseIf InStr(LCase(parentKey), "menu") Or LCase(parentKey) = "right" Then
+                    RemoveHandler child.ControlAdded, AddressOf TranslateControlOnEvent
                     AddHandler child.ControlAdded, AddressOf TranslateControlOnEvent
 
                 ElseIf TypeOf child Is MenuStrip Then
@@ -259,12 +260,11 @@ Partial Public Class MijnVertaling
                     If LookupText(key) <> String.Empty Then
                         child.Text = LookupText(key)
                     End If
-                    If child.GetType.ToString = "System.Windows.Forms.ComboBox" Then
-                        ApplyButtonText(child, Nothing)
+                ElseIf child.GetType.ToString = "System.Windows.Forms.ComboBox" Then
+                    ApplyButtonText(child, Nothing)
 
-                        RemoveHandler child.TextChanged, AddressOf ApplyButtonText
-                        AddHandler child.TextChanged, AddressOf ApplyButtonText
-                    End If
+                    RemoveHandler child.TextChanged, AddressOf ApplyButtonText
+                    AddHandler child.TextChanged, AddressOf ApplyButtonText
 
                 ElseIf child.GetType.ToString = "System.Windows.Forms.GroupBox" Then
                     RemoveHandler child.ControlAdded, AddressOf TranslateAddedItems
@@ -298,6 +298,7 @@ Partial Public Class MijnVertaling
                     TranslateElementHost(CType(child, ElementHost))
 
                 Else
+                    RemoveHandler child.ControlAdded, AddressOf TranslateControlOnEvent
                     AddHandler child.ControlAdded, AddressOf TranslateControlOnEvent
 
                 End If
@@ -324,6 +325,7 @@ Partial Public Class MijnVertaling
                                     RemoveHandler child.TextChanged, AddressOf SaveControlText
                                     child.Text = translated
                                     AddHandler child.TextChanged, AddressOf SaveControlText
+                                    RemoveHandler child.ControlAdded, AddressOf TranslateControlOnEvent
                                     AddHandler child.ControlAdded, AddressOf TranslateControlOnEvent
                                 End If
                             End If
@@ -354,9 +356,10 @@ Partial Public Class MijnVertaling
             ' Unhooked before translating, so later repaints do not translate again.
             RemoveHandler CType(bar, Control).Paint, AddressOf TranslateExplorerBar
 
-            ' The key needs a parent and a grandparent. The normalized group or item text is
-            ' appended to it for each lookup.
-            barKey = NormalizeText(sender.parent.parent.name & sender.parent.name & sender.name)
+            ' The key joins the grandparent's name (none for a bar placed on a top-level form), the
+            ' parent's and the bar's. The normalized group or item text is appended to it for
+            ' each lookup.
+            barKey = NormalizeText(If(sender.parent.parent Is Nothing, String.Empty, sender.parent.parent.name) & sender.parent.name & sender.name)
 
             For Each group As ExplorerBarGroup In sender.Groups
 

@@ -145,10 +145,11 @@ Namespace ACTtranslator
                     Case StringResources.bytf(-1247057666)
                         Dim manager As UIWorkflowManager = CType(e, UIWorkflowManager)
                         ' Definitions are translated now, and the handler translates again
-                        ' whenever the manager raises PropertyChanged. Each visit adds another
-                        ' subscription.
+                        ' whenever the manager raises PropertyChanged. Removing before adding
+                        ' keeps one subscription when the manager is visited again.
                         UpdateWorkflowDefinitions(manager)
                         Dim loader As WorkflowLoader = manager.WorkflowDesignerLoader
+                        RemoveHandler manager.PropertyChanged, AddressOf ApplyTranslation
                         AddHandler manager.PropertyChanged, AddressOf ApplyTranslation
                     Case StringResources.bytf(-1247057626)
                         Dim comboBox As Controls.ComboBox = CType(e, Controls.ComboBox)
@@ -159,7 +160,8 @@ Namespace ACTtranslator
                                 ' items. The first form normalizes the Name-plus-index key; the
                                 ' second does not.
                                 Dim attribute As Xml.XmlAttribute = DirectCast(comboBox.Items.Item(index), Xml.XmlAttribute)
-                                attribute.Value = LookupText(StringResources.bytf(-1247059486) & _currentRootName & NormalizeText(comboBox.Name & index.ToString()))
+                                Dim vertaling As String = LookupText(StringResources.bytf(-1247059486) & _currentRootName & NormalizeText(comboBox.Name & index.ToString()))
+                                If vertaling IsNot Nothing Then attribute.Value = vertaling
                             Catch ex As Exception
                             End Try
                             Try

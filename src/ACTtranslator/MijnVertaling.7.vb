@@ -53,8 +53,8 @@ Partial Public Class MijnVertaling
 
         ' Or evaluates both sides. A Nothing i2 counts as empty because VB string comparison
         ' treats Nothing as equal to String.Empty. A Nothing i1 throws in NormalizeText.
-        If beideI1 = String.Empty Or i2 = String.Empty Then Exit Sub
-        ReservedHook(LCase(beideI1) & StringResources.bytf(-1247057360) & i2)
+        If beideI1 = String.Empty Or beideI2 = String.Empty Then Exit Sub
+        ReservedHook(LCase(beideI1) & StringResources.bytf(-1247057360) & beideI2)
     End Sub
     Private Sub RecordPlainEntry(ByVal i1 As String, ByVal i2 As String)
 

@@ -139,7 +139,7 @@ Partial Public Class MijnVertaling
         key = CStr(NewLateBinding.LateGet(Nothing, GetType(Strings), StringResources.bytf(-1247058964), New Object() {NormalizeText(key)}, Nothing, Nothing, Nothing))
 
         ' Controls whose type name matches these resource strings are skipped entirely.
-        If Not e.GetType.ToString = StringResources.bytf(-1247058952) And Not InStr(e.GetType.ToString, StringResources.bytf(-1247058979)) And Not e.GetType.ToString = StringResources.bytf(-1247059913) And Not e.GetType.ToString = StringResources.bytf(-1247059866) Then
+        If Not e.GetType.ToString = StringResources.bytf(-1247058952) And InStr(e.GetType.ToString, StringResources.bytf(-1247058979)) = 0 And Not e.GetType.ToString = StringResources.bytf(-1247059913) And Not e.GetType.ToString = StringResources.bytf(-1247059866) Then
             If TypeOf e Is ToolStrip Then
                 Dim strip As ToolStrip = TryCast(e, ToolStrip)
                 TranslateToolStrip(strip, key)
@@ -163,10 +163,14 @@ Partial Public Class MijnVertaling
                 Catch ex As Exception
                 End Try
             ElseIf TypeOf e Is Act.UI.IdlePage Then
-                ' The first child control is assumed to be the WebBrowser.
-                Dim pageUrl As Uri = CType(e.Controls(0), WebBrowser).Document.Url
-                Dim browser As WebBrowser = CType(e.Controls(0), WebBrowser)
-                browser.Url = TranslateUrl(pageUrl)
+                ' The first child control is assumed to be the WebBrowser. As above, a page with
+                ' no document yet is left as it is.
+                Try
+                    Dim pageUrl As Uri = CType(e.Controls(0), WebBrowser).Document.Url
+                    Dim browser As WebBrowser = CType(e.Controls(0), WebBrowser)
+                    browser.Url = TranslateUrl(pageUrl)
+                Catch ex As Exception
+                End Try
             ElseIf TypeOf e Is StatusBar Then
                 ' Status bars are left as they are
             Else
