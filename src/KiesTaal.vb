@@ -136,6 +136,7 @@ Public Class KiesTaal
             UpdateFileRequest.Method = "GET"
             Dim UpdateFileResponse As Net.HttpWebResponse = DirectCast(UpdateFileRequest.GetResponse(), Net.HttpWebResponse)
             responeLastModified = UpdateFileResponse.LastModified
+            UpdateFileResponse.Close()
 
             'Local:
             Dim localAssembly As System.Reflection.Assembly = System.Reflection.Assembly.GetExecutingAssembly()

@@ -114,11 +114,14 @@ Namespace ACTtranslator
 			IsolatedStorageScope.User Or IsolatedStorageScope.Assembly, Nothing, Nothing)
 
 			Dim objIsolatedStorageStream As New IsolatedStorageFileStream( _
-				StringResources.bytf(-1247056193), FileMode.Truncate)
+				StringResources.bytf(-1247056193), FileMode.Create)
 
 			Dim formatter As IFormatter = New BinaryFormatter
-			formatter.Serialize(objIsolatedStorageStream, thisHash)
-			objIsolatedStorageStream.Close()
+			Try
+				formatter.Serialize(objIsolatedStorageStream, thisHash)
+			Finally
+				objIsolatedStorageStream.Close()
+			End Try
 
 			' sluit storagefile
 			myIsolatedStorageFile.Close()
