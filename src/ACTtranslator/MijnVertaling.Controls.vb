@@ -17,7 +17,6 @@ Imports Act.UI.Workflow.Views
 
 Namespace ACTtranslator
 Partial Public Class MijnVertaling
-    Implements Act.UI.IPlugin
 
     Private _topPartLoaded As Boolean
     Private _currentRootName As String
@@ -25,15 +24,13 @@ Partial Public Class MijnVertaling
     Private Sub TranslateGridColumns(ByVal e As C1FlexGrid, ByVal prefix As String)
         Dim obVertaling As String
 
-        Dim bovensteDeel As String = prefix
-        Dim welkeifTranslateOfSave As Boolean = True
         TranslateContextMenus(e)
         Dim key As String = String.Empty
         For i As Integer = 0 To e.Cols.Count - 1
             If e.Cols(i).Name <> String.Empty Then
-                key = bovensteDeel & e.Cols(i).Name
+                key = prefix & e.Cols(i).Name
             ElseIf e.Cols(i).Caption <> String.Empty Then
-                key = bovensteDeel & e.Cols(i).Caption
+                key = prefix & e.Cols(i).Caption
             Else
                 Continue For
             End If
@@ -62,10 +59,6 @@ Partial Public Class MijnVertaling
     ''' </summary>
     Private Sub TranslateMenuStrip(ByVal e As MenuStrip, ByVal prefix As String)
 
-        Dim bovensteDeel As String
-        bovensteDeel = prefix
-
-
         Dim menuItemCollection As ToolStripItemCollection
         Dim Translate As String
 
@@ -74,7 +67,7 @@ Partial Public Class MijnVertaling
         For i As Integer = 0 To e.Items.Count - 1
             ' Top-level menu items are keyed on the prefix plus their Name. Their dropdown items
             ' are keyed on the prefix plus their normalized Text instead.
-            Translate = bovensteDeel & e.Items(i).Name
+            Translate = prefix & e.Items(i).Name
             Select Case _applyTranslations
                 Case True
                     RecordEntry(Translate, e.Items(i).Text)
@@ -90,7 +83,7 @@ Partial Public Class MijnVertaling
             menuItemCollection = CType(e.Items(i), ToolStripMenuItem).DropDownItems
 
             For j As Integer = 0 To menuItemCollection.Count - 1
-                Translate = bovensteDeel & NormalizeKeyword(menuItemCollection(j).Text)
+                Translate = prefix & NormalizeKeyword(menuItemCollection(j).Text)
                 Select Case _applyTranslations
                     Case True
                         RecordEntry(Translate, menuItemCollection(j).Text)
@@ -187,30 +180,29 @@ Partial Public Class MijnVertaling
     ''' mode, submenu items are only visited when their parent item had a translation.
     ''' </summary>
     Private Sub TranslateContextMenus(ByVal e As Control)
-        Dim welkeifTranslateOfSave As Boolean = True
         'Als de controls een Contextmenu hebben moeten wij ons op hun niveau bevinden
         If e.ContextMenu IsNot Nothing Then
             Select Case _applyTranslations
                 Case True   'Opbouwen Translate
                     For Each hoofditem As System.Windows.Forms.MenuItem In e.ContextMenu.GetContextMenu.MenuItems
-                        RecordReversedEntry(CType(hoofditem, System.Windows.Forms.MenuItem).Text)
-                        If CType(hoofditem, System.Windows.Forms.MenuItem).MenuItems.Count <> 0 Then
-                            For Each submenuitem As System.Windows.Forms.MenuItem In CType(hoofditem, System.Windows.Forms.MenuItem).MenuItems
-                                RecordReversedEntry(CType(submenuitem, System.Windows.Forms.MenuItem).Text)
+                        RecordReversedEntry(hoofditem.Text)
+                        If hoofditem.MenuItems.Count <> 0 Then
+                            For Each submenuitem As System.Windows.Forms.MenuItem In hoofditem.MenuItems
+                                RecordReversedEntry(submenuitem.Text)
                             Next
                         End If
                     Next
 
                 Case False
                     For Each itm As System.Windows.Forms.MenuItem In e.ContextMenu.GetContextMenu.MenuItems
-                        Dim vert As String = LookupText("ContextMenu" & NormalizeKeyword(CType(itm, System.Windows.Forms.MenuItem).Text))
+                        Dim vert As String = LookupText("ContextMenu" & NormalizeKeyword(itm.Text))
                         If vert IsNot Nothing Then
-                            CType(itm, System.Windows.Forms.MenuItem).Text = vert
-                            If CType(itm, System.Windows.Forms.MenuItem).MenuItems.Count <> 0 Then
-                                For Each submenuitem As System.Windows.Forms.MenuItem In CType(itm, System.Windows.Forms.MenuItem).MenuItems
-                                    Dim subvertaling As String = LookupText("ContextMenu" & NormalizeKeyword(CType(submenuitem, System.Windows.Forms.MenuItem).Text))
+                            itm.Text = vert
+                            If itm.MenuItems.Count <> 0 Then
+                                For Each submenuitem As System.Windows.Forms.MenuItem In itm.MenuItems
+                                    Dim subvertaling As String = LookupText("ContextMenu" & NormalizeKeyword(submenuitem.Text))
                                     If subvertaling IsNot Nothing Then
-                                        CType(submenuitem, System.Windows.Forms.MenuItem).Text = subvertaling
+                                        submenuitem.Text = subvertaling
                                     End If
                                 Next
                             End If
@@ -220,13 +212,9 @@ Partial Public Class MijnVertaling
         End If
     End Sub
 
-    Private Sub TranslateExplorerBarGroups(ByVal e As UltraExplorerBar)
-        Dim welkeifTranslateOfSave As Boolean = True
+    Private Sub TranslateExplorerBarGroups(ByVal uExplorerBar As UltraExplorerBar)
         Dim captionText As String
         Dim Vertaling As Object
-
-        Dim uExplorerBar As UltraExplorerBar
-        uExplorerBar = e
 
         'En de Werken met files
         If uExplorerBar.Groups.Count > 0 Then
@@ -267,7 +255,6 @@ Partial Public Class MijnVertaling
     ''' group.
     ''' </summary>
     Public Sub NBDingToegevoegd(ByVal sender As Object, ByVal e As EventArgs)
-        Dim welkeifTranslateOfSave As Boolean = True
         Dim captionText As String
         Dim Vertaling As String
 
@@ -292,8 +279,7 @@ Partial Public Class MijnVertaling
                     Case True
                         RecordEntry(Vertaling, captionText)
                     Case False
-                        Dim VTest As String
-                        VTest = LookupText(Vertaling)
+                        Dim VTest As String = LookupText(Vertaling)
                         If VTest IsNot Nothing Then
                             tVergelijkingExplorerBar.Text = VTest
                             tVergelijkingExplorerBar.Settings.NavigationPaneCollapsedGroupAreaText = VTest
@@ -312,7 +298,6 @@ Partial Public Class MijnVertaling
     ''' </summary>
     Private Sub TranslateBarItems(ByVal e As Bar)
         Dim Translate As String
-        Dim welkeifTranslateOfSave As Boolean = True
 
         For i As Integer = 0 To e.Items.Count - 1
             Translate = e.Items(i).Name
@@ -356,7 +341,6 @@ Partial Public Class MijnVertaling
     Private Sub TranslateWindowByEvent(ByVal e As Object, ByVal gebeurtenis As WelkeACTGebeurtenis)
         Dim betoverdeController As Form
         Dim naamsobje As String
-        Dim welkeifTranslateOfSave As Boolean = True
 
 
         ' The form is found from the window handle of the event. A handle that does not belong to
@@ -386,7 +370,6 @@ Partial Public Class MijnVertaling
                         End If
 
                         ' For forms, the current root name is only updated in apply mode.
-                        _currentRootName = String.Empty
                         _currentRootName = naamsobje
                 End Select
 

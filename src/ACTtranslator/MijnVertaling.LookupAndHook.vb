@@ -4,8 +4,6 @@ Imports System.Runtime.InteropServices
 Namespace ACTtranslator
 Partial Public Class MijnVertaling
 
-    Implements Act.UI.IPlugin
-
     Private _resourceManager As System.Resources.ResourceManager
     Private eigenTaal As String
 
@@ -119,7 +117,7 @@ Partial Public Class MijnVertaling
         ''' </summary>
         Protected m_filterFunc As HookProc
 
-        Private Declare Function RoepVolgende Lib "user32.dll" Alias "CallNextHookEx" (ByVal p0 As System.IntPtr, ByVal p1 As Integer, ByVal p2 As System.IntPtr, ByVal p3 As System.IntPtr) As Integer
+        Private Declare Function CallNextHookEx Lib "user32.dll" (ByVal p0 As System.IntPtr, ByVal p1 As Integer, ByVal p2 As System.IntPtr, ByVal p3 As System.IntPtr) As Integer
         Private Declare Function SetWindowsHookEx Lib "user32.dll" (ByVal p0 As MijnVertaling.HaakSoort, ByVal p1 As HookProc, ByVal p2 As System.IntPtr, ByVal p3 As Integer) As System.IntPtr
         Private Declare Function UnhookWindowsHookEx Lib "user32.dll" (ByVal p0 As System.IntPtr) As Integer
         '-- Constructors --
@@ -150,12 +148,11 @@ Partial Public Class MijnVertaling
             Try
                 ' If code < 0, then we must pass it on immediately.
                 If (code < 0) Then
-                    Return RoepVolgende(m_hhook, code, wParam, lParam)
+                    Return CallNextHookEx(m_hhook, code, wParam, lParam)
                 End If
-                ' For a CBT hook code 6 is HCBT_CLICKSKIPPED (see WelkeActie). It is passed on
-                ' without raising an event.
-                If code = 6 Then
-                    Return RoepVolgende(m_hhook, code, wParam, lParam)
+                ' A skipped click is passed on without raising an event.
+                If code = WelkeActie.HCBT_CLICKSKIPPED Then
+                    Return CallNextHookEx(m_hhook, code, wParam, lParam)
                 End If
                 Dim e As New MijnVertaling.HaakWatsgebeurt
                 e.HookCode = code
@@ -165,7 +162,7 @@ Partial Public Class MijnVertaling
                 ' activate, focus or destroy step.
                 RaiseHookCalled(e)
 
-                Return RoepVolgende(m_hhook, code, wParam, lParam)
+                Return CallNextHookEx(m_hhook, code, wParam, lParam)
             Catch ex As Exception
                 ' Any exception from a handler ends here. CallNextHookEx is skipped for this call
                 ' and 0 is returned, which for a CBT hook lets the window operation go ahead.
@@ -243,21 +240,17 @@ Partial Public Class MijnVertaling
         Private Sub DispatchHookEvent(ByVal sender As Object, ByVal e As HaakWatsgebeurt)
             Try
                 Dim actie As MijnVertaling.WelkeActie = CType(e.HookCode, WelkeActie)
-                Dim wParam As IntPtr
-                Dim lParam As IntPtr
-                wParam = e.wParam
-                lParam = e.lParam
                 ' For these four CBT codes wParam is the handle of the window concerned. All other
                 ' codes are ignored.
                 Select Case actie
                     Case WelkeActie.HCBT_CREATEWND
-                        HandleCreateWnd(wParam, lParam)
+                        HandleCreateWnd(e.wParam, e.lParam)
                     Case WelkeActie.HCBT_DESTROYWND
-                        HandleDestroyWnd(wParam, lParam)
+                        HandleDestroyWnd(e.wParam, e.lParam)
                     Case WelkeActie.HCBT_ACTIVATE
-                        HandleActivate(wParam, lParam)
+                        HandleActivate(e.wParam, e.lParam)
                     Case WelkeActie.HCBT_SETFOCUS
-                        HandleSetFocus(wParam, lParam)
+                        HandleSetFocus(e.wParam, e.lParam)
                 End Select
             Catch ex As Exception
                 Throw
@@ -387,18 +380,12 @@ Partial Public Class MijnVertaling
                 kopWat = New System.Text.StringBuilder
 
                 kopWat.Capacity = klasseMaxNaam
-                Dim lengte As Integer = GetClassName(m_hwnd, kopWat, klasseMaxNaam)
+                GetClassName(m_hwnd, kopWat, klasseMaxNaam)
 
                 mijnKlas = kopWat.ToString
 
-                Dim titel As New System.Text.StringBuilder()
-                titel.Capacity = 256
-
-                m_title = titel.ToString
+                m_title = String.Empty
                 m_isDialog = mijnKlas = StringResources.bytf(-1247053539)
-
-                kopWat = Nothing
-                titel = Nothing
             Catch ex As Exception
                 Throw
             End Try

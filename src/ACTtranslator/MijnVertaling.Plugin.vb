@@ -1,6 +1,5 @@
 Namespace ACTtranslator
 Partial Public Class MijnVertaling
-    Implements Act.UI.IPlugin
 
     Private _watcher As WindowWatcher
 

@@ -9,7 +9,6 @@ Imports System.Xml
 Namespace ACTtranslator
 
 	Partial Public Class MijnVertaling
-		Implements Act.UI.IPlugin
 
 #Region "FIELDS"
 		Private InstallDate As String

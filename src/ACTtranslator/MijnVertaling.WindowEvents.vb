@@ -6,8 +6,6 @@ Imports System.Reflection.Assembly
 
 Namespace ACTtranslator
 Partial Public Class MijnVertaling
-    Implements Act.UI.IPlugin
-
 
 #Region "Event handlers"
 
@@ -19,10 +17,6 @@ Partial Public Class MijnVertaling
     ''' <param name="eventInfo">Windows "handle" of the opened form token albeit from the windows OS</param>
     ''' <remarks>this routine is also called when a usercontrol is opened in an ALREADY open form!!!</remarks>
     Private Sub TranslateWindowHandle(ByVal sender As Object, ByVal eventInfo As WelkeACTGebeurtenis)
-        ' Used only as the Case value True, so the first branch below runs when _applyTranslations
-        ' is True.
-        Dim recordMode As Boolean = True
-
         Try
             'get form using the windows "handle"
             Dim openedForm As Form
@@ -35,7 +29,7 @@ Partial Public Class MijnVertaling
                 If Not openedForm.Name.Contains("act") And Not openedForm.Name = "Light" Then
                     Dim formKey As String = NormalizeKeyword(openedForm.Name)
                     Select Case _applyTranslations
-                        Case recordMode                                    'translation Active
+                        Case True                                          'translation Active
                             RecordEntry(formKey, openedForm.Text)
                         Case Else                                          'translation ON
                             ' The lookup key is the form name as is, while recording stores the
@@ -113,8 +107,6 @@ Partial Public Class MijnVertaling
         Catch ex As Exception
         End Try
 
-        Return
-
     End Sub
 
     ''' <summary>
@@ -140,7 +132,6 @@ Partial Public Class MijnVertaling
         If hostControl IsNot Nothing Then
             TranslateControls(CType(hostControl, Control), CType(hostControl.Name, String))
         End If
-        Return
 
     End Sub
 
@@ -157,7 +148,6 @@ Partial Public Class MijnVertaling
             ' lowercase path keys built in TranslateControls.
             TranslateControls(CType(sender, Control), CStr(sender.parent.name & sender.Name & sender.Text))
         End If
-        Return
     End Sub
 
     ''' <summary>
@@ -170,7 +160,6 @@ Partial Public Class MijnVertaling
         '====================================================================================================
         'case when the parent contains multi elements and the actual translated gets overwritten again!!
         '====================================================================================================
-        Dim recordMode As Boolean = True
         Dim translatedText As String
 
         Try
@@ -186,7 +175,7 @@ Partial Public Class MijnVertaling
                     End If
                     Exit Sub
 
-                Case recordMode  'case when  translation is active
+                Case True  'case when  translation is active
                     RecordEntry(sender.parent.name & sender.name & sender.Text, sender.Text)
 
             End Select
@@ -225,7 +214,7 @@ Partial Public Class MijnVertaling
 
                 ' Keys accumulate down the tree, e.g. parentKey "frmMain" plus child "btnOk" gives
                 ' "frmmainbtnok". Renaming any ancestor changes every key below it.
-                Dim key As String = LCase(CType(parentKey & child.Name, String))
+                Dim key As String = LCase(parentKey & child.Name)
 
                 'get field specific translated text
                 '==================================================
@@ -305,7 +294,7 @@ Partial Public Class MijnVertaling
                 '==================================================
 
                 'Catch the different Control types.
-                If child.Text <> String.Empty And child.GetType.FullName <> "Janus.Windows.ExplorerBar.ExplorerBar" And child.GetType.ToString <> "Janus.Windows.ExplorerBar.ExplorerBar" Then
+                If child.Text <> String.Empty And child.GetType.FullName <> "Janus.Windows.ExplorerBar.ExplorerBar" Then
                     Select Case _applyTranslations
                         Case True   'translation  ON!
                             RecordEntry(key, child.Text)
@@ -338,7 +327,6 @@ Partial Public Class MijnVertaling
             Next
 
         End If
-        Return
     End Sub
 
     ''' <summary>
@@ -398,9 +386,7 @@ Partial Public Class MijnVertaling
 
             End If
 
-            ' The empty strings add nothing, so the argument is the parent name followed by the
-            ' text.
-            ReservedHook(CStr(sender.parent.name & "" & sender.Text & "" & ""))
+            ReservedHook(CStr(sender.parent.name & sender.Text))
         End If
     End Sub
 
@@ -454,15 +440,6 @@ Partial Public Class MijnVertaling
                     result = Replace(translation, "_screenID_", parts(i))
                 End If
             Next
-        Else
-            If InStr(translation, "_screenID_") Then
-                Dim parts() As String = Split(original, "_screenID_")
-                For i As Integer = 0 To parts.Length - 1
-                    If IsNumeric(parts(i)) Then
-                        result = Replace(translation, "_screenID_", parts(i))
-                    End If
-                Next
-            End If
         End If
 
         Return result

@@ -6,10 +6,6 @@ Imports Act.UI.Workflow.Design.Recurrence
 
 Namespace ACTtranslator
     Partial Public Class MijnVertaling
-        Implements Act.UI.IPlugin
-
-#Region "Variables"
-#End Region
 
 #Region "File Functions - Translate files"
         ''' <summary>

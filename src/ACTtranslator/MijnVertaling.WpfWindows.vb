@@ -1,21 +1,11 @@
-Imports System.Resources
-Imports ACTtranslator2011.ACTtranslator
-
-Imports Act.UI.Workflow
-Imports Act.UI
-
 Namespace ACTtranslator
 Partial Public Class MijnVertaling
-    Implements Act.UI.IPlugin
-
 
     ''' <summary>
     ''' Two independent checks on the root name; when both match, the text is set and the tree
     ''' translated twice.
     ''' </summary>
     Private Sub ApplyTranslation(ByVal sender As Object, ByVal e As EventArgs)
-        Dim firstSetError, firstError, secondSetError, secondError As Exception
-
         Try
             ' InStr returns 0 both when the text is absent and when _currentRootName is Nothing,
             ' so this block is then skipped.
@@ -26,14 +16,14 @@ Partial Public Class MijnVertaling
                     If LookupText(StringResources.bytf(-1247059486) & _currentRootName) <> String.Empty Then
                         CallByName(sender, StringResources.bytf(-1247057284), CallType.Let, LookupText(StringResources.bytf(-1247059486) & _currentRootName))
                     End If
-                Catch firstSetError
+                Catch
                 End Try
 
                 If CallByName(sender, StringResources.bytf(-1247057336), CallType.Get) IsNot Nothing Then
                     TranslateTree(CallByName(sender, StringResources.bytf(-1247057336), CallType.Get))
                 End If
             End If
-        Catch firstError
+        Catch
 
         End Try
 
@@ -46,14 +36,14 @@ Partial Public Class MijnVertaling
                     If LookupText(StringResources.bytf(-1247059486) & _currentRootName) <> String.Empty Then
                         CallByName(sender, StringResources.bytf(-1247057284), CallType.Let, LookupText(StringResources.bytf(-1247059486) & _currentRootName))
                     End If
-                Catch secondSetError
+                Catch
                 End Try
 
                 If CallByName(sender, StringResources.bytf(-1247057336), CallType.Get) IsNot Nothing Then
                     TranslateTree(CallByName(sender, StringResources.bytf(-1247057336), CallType.Get))
                 End If
             End If
-        Catch secondError
+        Catch
 
         End Try
     End Sub
