@@ -136,26 +136,26 @@ Partial Public Class MijnVertaling
         Try
             Dim el As UIElement = e.Child
             If TypeOf el Is PendingItemsControl Then
-                Dim pic As PendingItemsControl = CType(el, PendingItemsControl)
+                Dim hosted As PendingItemsControl = CType(el, PendingItemsControl)
 
-                Dim inpic = CType(pic.Content, System.Windows.Controls.Grid)
-                For rowcountOrAutosizemode As Integer = 0 To inpic.Children.Count - 1
-                    Dim grp = inpic.Children(rowcountOrAutosizemode)
+                Dim grid = CType(hosted.Content, System.Windows.Controls.Grid)
+                For index As Integer = 0 To grid.Children.Count - 1
+                    Dim child = grid.Children(index)
                     ' A per-child Try keeps one failing child from stopping the remaining
                     ' children.
                     Try
-                        TranslateTree(grp)
+                        TranslateTree(child)
                     Catch ex As Exception
 
                     End Try
                 Next
             ElseIf TypeOf el Is RunWorkflowControl Then
-                Dim pic As RunWorkflowControl = CType(el, RunWorkflowControl)
+                Dim hosted As RunWorkflowControl = CType(el, RunWorkflowControl)
 
-                Dim inpic = CType(pic.Content, System.Windows.Controls.Grid)
-                For rowcountOrAutosizemode As Integer = 0 To inpic.Children.Count - 1
-                    Dim grp = inpic.Children(rowcountOrAutosizemode)
-                    TranslateTree(grp)
+                Dim grid = CType(hosted.Content, System.Windows.Controls.Grid)
+                For index As Integer = 0 To grid.Children.Count - 1
+                    Dim child = grid.Children(index)
+                    TranslateTree(child)
                 Next
             Else
                 TranslateTree(el)
@@ -214,7 +214,7 @@ Partial Public Class MijnVertaling
 
     Private Sub TranslateExplorerBarGroups(ByVal uExplorerBar As UltraExplorerBar)
         Dim captionText As String
-        Dim Vertaling As Object
+        Dim groupKey As Object
 
         'En de Werken met files
         If uExplorerBar.Groups.Count > 0 Then
@@ -227,22 +227,22 @@ Partial Public Class MijnVertaling
 
             For i As Integer = 0 To uExplorerBar.Groups.Count - 1
                 captionText = CType(uExplorerBar.Groups.All(i), UltraExplorerBarGroup).Text
-                Dim tVergelijkingExplorerBar As UltraExplorerBarGroup = CType(uExplorerBar.Groups.All(i), UltraExplorerBarGroup)
+                Dim group As UltraExplorerBarGroup = CType(uExplorerBar.Groups.All(i), UltraExplorerBarGroup)
                 ' The group key is "ExplorerBar" plus the group Key, normalized, so it does not
                 ' depend on the displayed caption.
-                Vertaling = NormalizeText("ExplorerBar" & uExplorerBar.Groups(i).Key)
+                groupKey = NormalizeText("ExplorerBar" & uExplorerBar.Groups(i).Key)
                 Select Case _applyTranslations
                     Case True
-                        RecordEntry(Vertaling, captionText)
+                        RecordEntry(groupKey, captionText)
                     Case False
                         ' In apply mode, a group that has no translation but has a non-empty
                         ' caption is still recorded. This collects untranslated groups even while
                         ' translating.
-                        If LookupText(Vertaling) IsNot Nothing Then
-                            tVergelijkingExplorerBar.Text = LookupText(Vertaling)
+                        If LookupText(groupKey) IsNot Nothing Then
+                            group.Text = LookupText(groupKey)
                         Else
                             If captionText <> String.Empty Then
-                                RecordEntry(Vertaling, captionText)
+                                RecordEntry(groupKey, captionText)
                             End If
                         End If
                 End Select
@@ -256,10 +256,10 @@ Partial Public Class MijnVertaling
     ''' </summary>
     Public Sub NBDingToegevoegd(ByVal sender As Object, ByVal e As EventArgs)
         Dim captionText As String
-        Dim Vertaling As String
+        Dim groupKey As String
 
 
-        Dim tVergelijkingExplorerBar As UltraExplorerBarGroup
+        Dim group As UltraExplorerBarGroup
         Dim uExplorerBar As UltraExplorerBar
         uExplorerBar = CType(sender, UltraExplorerBar)
 
@@ -272,19 +272,19 @@ Partial Public Class MijnVertaling
 
             For i As Integer = 0 To uExplorerBar.Groups.Count - 1
                 captionText = CType(uExplorerBar.Groups.All(i), UltraExplorerBarGroup).Text
-                tVergelijkingExplorerBar = CType(uExplorerBar.Groups.All(i), UltraExplorerBarGroup)
+                group = CType(uExplorerBar.Groups.All(i), UltraExplorerBarGroup)
 
-                Vertaling = NormalizeText("ExplorerBar" & uExplorerBar.Groups(i).Key)
+                groupKey = NormalizeText("ExplorerBar" & uExplorerBar.Groups(i).Key)
                 Select Case _applyTranslations
                     Case True
-                        RecordEntry(Vertaling, captionText)
+                        RecordEntry(groupKey, captionText)
                     Case False
-                        Dim VTest As String = LookupText(Vertaling)
-                        If VTest IsNot Nothing Then
-                            tVergelijkingExplorerBar.Text = VTest
-                            tVergelijkingExplorerBar.Settings.NavigationPaneCollapsedGroupAreaText = VTest
+                        Dim translation As String = LookupText(groupKey)
+                        If translation IsNot Nothing Then
+                            group.Text = translation
+                            group.Settings.NavigationPaneCollapsedGroupAreaText = translation
                         ElseIf captionText <> String.Empty Then
-                            RecordEntry(Vertaling, captionText)
+                            RecordEntry(groupKey, captionText)
                         End If
                 End Select
             Next
@@ -339,34 +339,34 @@ Partial Public Class MijnVertaling
 
 
     Private Sub TranslateWindowByEvent(ByVal e As Object, ByVal gebeurtenis As WelkeACTGebeurtenis)
-        Dim betoverdeController As Form
+        Dim openedForm As Form
         Dim naamsobje As String
 
 
         ' The form is found from the window handle of the event. A handle that does not belong to
         ' a Form takes the UserControl branch.
-        betoverdeController = TryCast(Control.FromHandle(gebeurtenis.Pakker), Form)
+        openedForm = TryCast(Control.FromHandle(gebeurtenis.Pakker), Form)
 
-        If betoverdeController IsNot Nothing Then
+        If openedForm IsNot Nothing Then
 
             ' Forms whose Name contains "." are skipped, and so are forms whose type is exactly
             ' the base Form.
-            If Not betoverdeController.Name.Contains(".") _
-                       And Not betoverdeController.GetType.ToString = "System.Windows.Forms.Form" _
+            If Not openedForm.Name.Contains(".") _
+                       And Not openedForm.GetType.ToString = "System.Windows.Forms.Form" _
                        Then
                 'Naam van het vak
-                naamsobje = NormalizeKeyword(betoverdeController.Name)
+                naamsobje = NormalizeKeyword(openedForm.Name)
 
                 'Naam van de form
                 Select Case _applyTranslations
                     Case True
-                        RecordEntry("Form" & naamsobje, betoverdeController.Text)
+                        RecordEntry("Form" & naamsobje, openedForm.Text)
 
                     Case False
                         ' Form titles are recorded and looked up with "Form" in front of the
                         ' normalized name.
                         If LookupText("Form" & naamsobje) IsNot Nothing Then
-                            betoverdeController.Text = LookupText("Form" & naamsobje)
+                            openedForm.Text = LookupText("Form" & naamsobje)
                         End If
 
                         ' For forms, the current root name is only updated in apply mode.
@@ -388,12 +388,12 @@ Partial Public Class MijnVertaling
             If InStr(gebeurtenis.Klas, "UserControl") Then
                 Dim source As HwndSource
 
-                Dim obWorkflowControl As ACTDelayActivityEditorDialog
-                Dim obWorkflowControlx As ManageWorkflowsDialog
-                Dim obWorkflowControlz As SendEmailActivityEditorDialog
-                Dim obWorkflowControly As ScheduleACTActivityEditorDialog
-                Dim obWorkflowControlzy As WorkflowEditorDialog
-                Dim obAgb As AdornerDecorator
+                Dim delayDialog As ACTDelayActivityEditorDialog
+                Dim manageDialog As ManageWorkflowsDialog
+                Dim sendDialog As SendEmailActivityEditorDialog
+                Dim scheduleDialog As ScheduleACTActivityEditorDialog
+                Dim editorDialog As WorkflowEditorDialog
+                Dim decorator As AdornerDecorator
 
                 Try
                     source = HwndSource.FromHwnd(gebeurtenis.Pakker)
@@ -409,30 +409,30 @@ Partial Public Class MijnVertaling
                     ' types get their Title set right away, where there is a translation for it.
                     Select Case source.RootVisual.ToString
                         Case "Act.UI.Workflow.Dialogs.ACTDelayActivityEditorDialog"
-                            obWorkflowControl = source.RootVisual
-                            AddHandler obWorkflowControl.ContentRendered, AddressOf ApplyTranslation
+                            delayDialog = source.RootVisual
+                            AddHandler delayDialog.ContentRendered, AddressOf ApplyTranslation
                         Case "Act.UI.Workflow.Dialogs.ManageWorkflowsDialog"
-                            obWorkflowControlx = source.RootVisual
-                            AddHandler obWorkflowControlx.ContentRendered, AddressOf ApplyTranslation
+                            manageDialog = source.RootVisual
+                            AddHandler manageDialog.ContentRendered, AddressOf ApplyTranslation
                         Case "Act.UI.Workflow.Dialogs.SendEmailActivityEditorDialog"
-                            obWorkflowControlz = source.RootVisual
-                            If LookupText("Form" & _currentRootName) IsNot Nothing Then obWorkflowControlz.Title = LookupText("Form" & _currentRootName)
+                            sendDialog = source.RootVisual
+                            If LookupText("Form" & _currentRootName) IsNot Nothing Then sendDialog.Title = LookupText("Form" & _currentRootName)
 
-                            AddHandler obWorkflowControlz.ContentRendered, AddressOf ApplyTranslation
+                            AddHandler sendDialog.ContentRendered, AddressOf ApplyTranslation
                         Case "Act.UI.Workflow.Dialogs.ScheduleACTActivityEditorDialog"
-                            obWorkflowControly = source.RootVisual
-                            If LookupText("Form" & _currentRootName) IsNot Nothing Then obWorkflowControly.Title = LookupText("Form" & _currentRootName)
+                            scheduleDialog = source.RootVisual
+                            If LookupText("Form" & _currentRootName) IsNot Nothing Then scheduleDialog.Title = LookupText("Form" & _currentRootName)
 
-                            AddHandler obWorkflowControly.ContentRendered, AddressOf ApplyTranslation
+                            AddHandler scheduleDialog.ContentRendered, AddressOf ApplyTranslation
                         Case "Act.UI.Workflow.Dialogs.WorkflowEditorDialog"
-                            obWorkflowControlzy = source.RootVisual
-                            If LookupText("Form" & _currentRootName) IsNot Nothing Then obWorkflowControlzy.Title = LookupText("Form" & _currentRootName)
+                            editorDialog = source.RootVisual
+                            If LookupText("Form" & _currentRootName) IsNot Nothing Then editorDialog.Title = LookupText("Form" & _currentRootName)
 
-                            AddHandler obWorkflowControlzy.ContentRendered, AddressOf ApplyTranslation
+                            AddHandler editorDialog.ContentRendered, AddressOf ApplyTranslation
 
                         Case "System.Windows.Documents.AdornerDecorator"
-                            obAgb = source.RootVisual
-                            AddHandler obAgb.Initialized, AddressOf ApplyTranslation
+                            decorator = source.RootVisual
+                            AddHandler decorator.Initialized, AddressOf ApplyTranslation
                         Case Else
                             ' Root types not listed above are only reported by name to
                             ' ReservedHook.

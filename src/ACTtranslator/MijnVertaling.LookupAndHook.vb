@@ -7,7 +7,7 @@ Partial Public Class MijnVertaling
     Private _resourceManager As System.Resources.ResourceManager
     Private eigenTaal As String
 
-    Private Function LookupText(ByVal opID As String) As Object
+    Private Function LookupText(ByVal key As String) As Object
         ' When no case matches, the manager from the previous call is reused. On a first call with
         ' no match it is Nothing and GetString throws.
         Select Case UCase(RegSortingFieldName)
@@ -42,61 +42,61 @@ Partial Public Class MijnVertaling
         End Select
         ' Keys are looked up in their normalized form, with the characters stripped and in lower
         ' case. GetString returns Nothing for an unknown key.
-        Return _resourceManager.GetString(NormalizeText(opID))
+        Return _resourceManager.GetString(NormalizeText(key))
     End Function
-    Private Sub RecordEntry(ByVal i1 As String, ByVal i2 As String)
+    Private Sub RecordEntry(ByVal key As String, ByVal text As String)
 
-        Dim beideI1 As String = NormalizeText(i1)
-        Dim beideI2 As String = StripChars(i2)
+        Dim normalizedKey As String = NormalizeText(key)
+        Dim strippedText As String = StripChars(text)
 
-        ' Or evaluates both sides. A Nothing i2 counts as empty because VB string comparison
-        ' treats Nothing as equal to String.Empty. A Nothing i1 throws in NormalizeText.
-        If beideI1 = String.Empty Or beideI2 = String.Empty Then Exit Sub
-        ReservedHook(LCase(beideI1) & StringResources.bytf(-1247057360) & beideI2)
+        ' Or evaluates both sides. A Nothing text counts as empty because VB string comparison
+        ' treats Nothing as equal to String.Empty. A Nothing key throws in NormalizeText.
+        If normalizedKey = String.Empty Or strippedText = String.Empty Then Exit Sub
+        ReservedHook(LCase(normalizedKey) & StringResources.bytf(-1247057360) & strippedText)
     End Sub
-    Private Sub RecordPlainEntry(ByVal i1 As String, ByVal i2 As String)
+    Private Sub RecordPlainEntry(ByVal key As String, ByVal text As String)
 
-        Dim beideI1 As String = NormalizeText(i1)
-        If beideI1 = String.Empty Or i2 = String.Empty Then Exit Sub
-        ReservedHook(beideI1 & StringResources.bytf(-1247057360) & i2)
+        Dim normalizedKey As String = NormalizeText(key)
+        If normalizedKey = String.Empty Or text = String.Empty Then Exit Sub
+        ReservedHook(normalizedKey & StringResources.bytf(-1247057360) & text)
     End Sub
 
-    Private Sub RecordReversedEntry(ByVal i2 As String)
-        Dim beideI2 As String = NormalizeKeyword(i2)
-        If beideI2 = String.Empty Then Exit Sub
-        ' The key carries an extra prefix and uses the keyword normalization. The value is i2
+    Private Sub RecordReversedEntry(ByVal text As String)
+        Dim keyword As String = NormalizeKeyword(text)
+        If keyword = String.Empty Then Exit Sub
+        ' The key carries an extra prefix and uses the keyword normalization. The value is the text
         ' unchanged.
-        ReservedHook(StringResources.bytf(-1247059594) & beideI2 & StringResources.bytf(-1247057360) & i2)
+        ReservedHook(StringResources.bytf(-1247059594) & keyword & StringResources.bytf(-1247057360) & text)
     End Sub
     ''' <summary>
     ''' Removes every character of the set, then lowercases. A Nothing argument throws.
     ''' </summary>
-    Private Function NormalizeText(ByVal s1 As String) As Object
+    Private Function NormalizeText(ByVal text As String) As Object
         For Each c As Char In StringResources.bytf(-1247063200).ToCharArray
-            s1 = s1.Replace(c, String.Empty)
+            text = text.Replace(c, String.Empty)
         Next
-        Return LCase(s1)
+        Return LCase(text)
     End Function
     ''' <summary>
     ''' Same steps as NormalizeText but with a different character set, for keyword keys.
     ''' </summary>
-    Private Function NormalizeKeyword(ByVal s1 As String) As Object
+    Private Function NormalizeKeyword(ByVal text As String) As Object
         For Each c As Char In StringResources.bytf(-1247063172).ToCharArray
-            s1 = s1.Replace(c, String.Empty)
+            text = text.Replace(c, String.Empty)
         Next
-        Return LCase(s1)
+        Return LCase(text)
     End Function
     ''' <summary>
     ''' Unlike NormalizeText, Nothing is returned unchanged and case is kept.
     ''' </summary>
-    Private Function StripChars(ByVal s1 As String) As Object
-        If Not s1 Is Nothing Then
+    Private Function StripChars(ByVal text As String) As Object
+        If Not text Is Nothing Then
             For Each c As Char In StringResources.bytf(-1247063207).ToCharArray
-                s1 = s1.Replace(c, String.Empty)
+                text = text.Replace(c, String.Empty)
             Next
         End If
 
-        Return s1
+        Return text
     End Function
 
     ''' <summary>
@@ -371,18 +371,18 @@ Partial Public Class MijnVertaling
         ''' </summary>
         Private Sub CaptureWindowInfo(ByVal wparam As IntPtr)
             Try
-                Dim kopWat As System.Text.StringBuilder
+                Dim classNameBuffer As System.Text.StringBuilder
                 m_hwnd = wparam
 
                 ' GetClassName counts the terminator in this limit, so class names longer than 39
                 ' characters come back truncated.
                 Dim klasseMaxNaam As Integer = 40
-                kopWat = New System.Text.StringBuilder
+                classNameBuffer = New System.Text.StringBuilder
 
-                kopWat.Capacity = klasseMaxNaam
-                GetClassName(m_hwnd, kopWat, klasseMaxNaam)
+                classNameBuffer.Capacity = klasseMaxNaam
+                GetClassName(m_hwnd, classNameBuffer, klasseMaxNaam)
 
-                mijnKlas = kopWat.ToString
+                mijnKlas = classNameBuffer.ToString
 
                 m_title = String.Empty
                 m_isDialog = mijnKlas = StringResources.bytf(-1247053539)

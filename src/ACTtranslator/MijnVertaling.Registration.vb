@@ -31,68 +31,68 @@ Namespace ACTtranslator
 		Private _registrationForm As lanrinoLogo
 #End Region
 
-		Private Sub UpdateWorkflowDefinitions(ByVal ActProject As Act.UI.Workflow.UIWorkflowManager)
+		Private Sub UpdateWorkflowDefinitions(ByVal manager As Act.UI.Workflow.UIWorkflowManager)
 
-			If ActProject.Definitions.Count > 0 Then
+			If manager.Definitions.Count > 0 Then
 
-				For i As Integer = 0 To ActProject.Definitions.Count - 1
+				For i As Integer = 0 To manager.Definitions.Count - 1
 
-					Dim vertaling As String = LookupText(StringResources.bytf(-1247059486) & ActProject.Definitions(i).ID.ToString & StringResources.bytf(-1247056217))
-					If Not vertaling = String.Empty Then ActProject.Definitions(i).Description = vertaling
+					Dim vertaling As String = LookupText(StringResources.bytf(-1247059486) & manager.Definitions(i).ID.ToString & StringResources.bytf(-1247056217))
+					If Not vertaling = String.Empty Then manager.Definitions(i).Description = vertaling
 
-					Dim VertaaldeNaam As String = LookupText(StringResources.bytf(-1247059486) & ActProject.Definitions(i).ID.ToString & StringResources.bytf(-1247059029))
-					If Not VertaaldeNaam = String.Empty Then ActProject.Definitions(i).Name = VertaaldeNaam
+					Dim VertaaldeNaam As String = LookupText(StringResources.bytf(-1247059486) & manager.Definitions(i).ID.ToString & StringResources.bytf(-1247059029))
+					If Not VertaaldeNaam = String.Empty Then manager.Definitions(i).Name = VertaaldeNaam
 
 				Next
 			End If
 
 		End Sub
 
-		Private Sub ApplyLateBoundText(ByVal glb As Object, ByVal strORGfield As String)
+		Private Sub ApplyLateBoundText(ByVal element As Object, ByVal key As String)
 
-			Dim Tekst As String = LookupText(strORGfield)
+			Dim translation As String = LookupText(key)
 
-			If (Not Tekst = String.Empty) And CallByName(glb, StringResources.bytf(-1247059175), CallType.Get) <> String.Empty Then
+			If (Not translation = String.Empty) And CallByName(element, StringResources.bytf(-1247059175), CallType.Get) <> String.Empty Then
 
-				If InStr(Tekst, StringResources.bytf(-1247058554)) > 0 Then
-					Tekst = ResolveTranslation(Tekst, CallByName(glb, StringResources.bytf(-1247059175), CallType.Get))
+				If InStr(translation, StringResources.bytf(-1247058554)) > 0 Then
+					translation = ResolveTranslation(translation, CallByName(element, StringResources.bytf(-1247059175), CallType.Get))
 				End If
 
-				CallByName(glb, StringResources.bytf(-1247059135), CallType.Let, Tekst)
+				CallByName(element, StringResources.bytf(-1247059135), CallType.Let, translation)
 
 			Else
-				ReservedHook(NormalizeText(strORGfield) & StringResources.bytf(-1247057360) & CallByName(glb, StringResources.bytf(-1247059135), CallType.Get))
+				ReservedHook(NormalizeText(key) & StringResources.bytf(-1247057360) & CallByName(element, StringResources.bytf(-1247059135), CallType.Get))
 			End If
 
 		End Sub
 
-		Private Sub ApplyLateBoundValue(ByVal glb As Object, ByVal strORGfield As String)
+		Private Sub ApplyLateBoundValue(ByVal element As Object, ByVal key As String)
 
-			Dim Tekst As String = LookupText(strORGfield)
+			Dim translation As String = LookupText(key)
 
-			If (Not Tekst = String.Empty) Then
+			If (Not translation = String.Empty) Then
 
-				If InStr(Tekst, StringResources.bytf(-1247058554)) > 0 Then
-					Tekst = ResolveTranslation(Tekst, CallByName(glb, StringResources.bytf(-1247057336), CallType.Get))
+				If InStr(translation, StringResources.bytf(-1247058554)) > 0 Then
+					translation = ResolveTranslation(translation, CallByName(element, StringResources.bytf(-1247057336), CallType.Get))
 				End If
 
-				CallByName(glb, StringResources.bytf(-1247057336), CallType.Let, Tekst)
+				CallByName(element, StringResources.bytf(-1247057336), CallType.Let, translation)
 
 			Else
-				ReservedHook(NormalizeText(strORGfield) & StringResources.bytf(-1247057360) & CallByName(glb, StringResources.bytf(-1247057336), CallType.Get))
+				ReservedHook(NormalizeText(key) & StringResources.bytf(-1247057360) & CallByName(element, StringResources.bytf(-1247057336), CallType.Get))
 			End If
 
 		End Sub
 
-		Private Sub TrySetLateBoundValue(ByVal glb As Object, ByVal strORGfield As String)
+		Private Sub TrySetLateBoundValue(ByVal element As Object, ByVal key As String)
 
-			If LookupText(strORGfield) <> String.Empty Then
+			If LookupText(key) <> String.Empty Then
 				Try
-					CallByName(glb, StringResources.bytf(-1247056206), CallType.Let, LookupText(strORGfield))
+					CallByName(element, StringResources.bytf(-1247056206), CallType.Let, LookupText(key))
 				Catch ex As Exception
 				End Try
 			Else
-				ReservedHook(NormalizeText(strORGfield) & StringResources.bytf(-1247057360) & CallByName(glb, StringResources.bytf(-1247056206), CallType.Get))
+				ReservedHook(NormalizeText(key) & StringResources.bytf(-1247057360) & CallByName(element, StringResources.bytf(-1247056206), CallType.Get))
 			End If
 
 		End Sub

@@ -250,10 +250,10 @@ Partial Public Class MijnVertaling
                         child.Text = LookupText(key)
                     End If
                 ElseIf child.GetType.ToString = "System.Windows.Forms.ComboBox" Then
-                    ApplyButtonText(child, Nothing)
+                    ApplyComboBoxText(child, Nothing)
 
-                    RemoveHandler child.TextChanged, AddressOf ApplyButtonText
-                    AddHandler child.TextChanged, AddressOf ApplyButtonText
+                    RemoveHandler child.TextChanged, AddressOf ApplyComboBoxText
+                    AddHandler child.TextChanged, AddressOf ApplyComboBoxText
 
                 ElseIf child.GetType.ToString = "System.Windows.Forms.GroupBox" Then
                     RemoveHandler child.ControlAdded, AddressOf TranslateAddedItems
@@ -373,7 +373,7 @@ Partial Public Class MijnVertaling
     ''' <param name="sender">ComboBox Object</param>
     ''' <param name="args">Any Arguments</param>
     ''' <remarks></remarks>
-    Private Sub ApplyButtonText(ByVal sender As Object, ByVal args As System.EventArgs)
+    Private Sub ApplyComboBoxText(ByVal sender As Object, ByVal args As System.EventArgs)
         ' An empty parent name also equals Nothing here, so such controls are skipped.
         If Not sender.parent.name = Nothing AndAlso sender.GetType.ToString = "System.Windows.Forms.ComboBox" Then
 
