@@ -1,6 +1,6 @@
 Public Class KiesTaalTests
 
-    ' J5: OK writes the picked language to isolated storage; a new dialog shows it checked.
+    ' OK writes the picked language to isolated storage; a new dialog shows it checked.
     <Fact>
     Public Sub PickedLanguageIsCheckedAgainInANewDialog()
         Using first As New KiesTaal()
@@ -17,7 +17,7 @@ Public Class KiesTaalTests
         End Using
     End Sub
 
-    ' J5: the language that a radio's label names is the one whose code OK saves.
+    ' The language that a radio's label names is the one whose code OK saves.
     <Theory>
     <InlineData("Dutch", "NL")>
     <InlineData("Duitse", "DE")>
@@ -43,7 +43,7 @@ Public Class KiesTaalMenuTests
         Return Application.OpenForms.OfType(Of lanrinoLogo).ToArray()
     End Function
 
-    ' J6: Registreer opens the activation dialog with its purchase fields hidden.
+    ' Registreer opens the activation dialog with its purchase fields hidden.
     <Fact>
     Public Sub RegistreerOpensTheActivationDialogWithThePurchaseFieldsHidden()
         AppState.LicenseData = New Hashtable
@@ -58,7 +58,7 @@ Public Class KiesTaalMenuTests
         End Using
     End Sub
 
-    ' J7: Info shows the about box; on OK the activation dialog follows only on a trial.
+    ' Info shows the about box; on OK the activation dialog follows only on a trial.
     <Theory>
     <InlineData(True, 1)>
     <InlineData(False, 0)>
@@ -81,7 +81,7 @@ Public Class KiesTaalMenuTests
         End Using
     End Sub
 
-    ' J8: the update check logs what it found: an older copy on the server, or no connection.
+    ' The update check logs what it found: an older copy on the server, or no connection.
     <Theory>
     <InlineData(True, "Update: Actuele versie")>
     <InlineData(False, "Update: Geen download verbinding met het internet")>

@@ -4,7 +4,7 @@ Public Class LanrinoLogoTests
         Return logo.Controls.Find(name, True)(0)
     End Function
 
-    ' J9: Load shows the licence state that the licence table holds.
+    ' Load shows the licence state that the licence table holds.
     <Theory>
     <InlineData("bAddtivering", 3, 0, "U heeft nog 11 invoercodes over voor de Translator te activeren")>
     <InlineData("bAddtivering", 20, 0, "U heeft geen invoercodes meer over. Voer de activeringscode in om door te gaan.")>
@@ -25,7 +25,7 @@ Public Class LanrinoLogoTests
         End Using
     End Sub
 
-    ' J9: only "after purchase" opens the invoice box; DemoRadio reaches the handler through the
+    ' Only "after purchase" opens the invoice box; DemoRadio reaches the handler through the
     ' radio it unchecks.
     <Fact>
     Public Sub OptionRadiosSwitchTheInvoiceBox()
@@ -43,7 +43,7 @@ Public Class LanrinoLogoTests
         End Using
     End Sub
 
-    ' J9: OK closes the dialog with OK.
+    ' OK closes the dialog with OK.
     <Fact>
     Public Sub OkClosesWithOk()
         AppState.LicenseData = New Hashtable
@@ -53,7 +53,7 @@ Public Class LanrinoLogoTests
         End Using
     End Sub
 
-    ' J11: an(text, title) shows the popup with them; an() shows the last one again.
+    ' an(text, title) shows the popup with them; an() shows the last one again.
     <Fact>
     Public Sub NotificationShowsTitleAndTextAndTheLastOneAgain()
         Using New lanrinoLogo()

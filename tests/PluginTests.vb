@@ -1,6 +1,6 @@
 Public Class PluginTests
 
-    ' J1: the host calls OnLoad; the plug-in's item in the host's main menu opens KiesTaal. With
+    ' The host calls OnLoad; the plug-in's item in the host's main menu opens KiesTaal. With
     ' the hidden strings standing as their keys, OnLoad stops after adding the item.
     <Fact>
     Public Sub OnLoadAddsTheMenuItemThatOpensTheOptionsDialog()
