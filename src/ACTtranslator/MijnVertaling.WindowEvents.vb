@@ -72,34 +72,34 @@ Partial Public Class MijnVertaling
                         Dim delayDialog As ACTDelayActivityEditorDialog = CType(source.RootVisual, ACTDelayActivityEditorDialog)
                         ' Translation is deferred to ContentRendered, when the window's content
                         ' has been built and rendered.
-                        AddHandler CType(delayDialog, System.Windows.Window).ContentRendered, AddressOf ApplyTranslation
+                        AddHandler delayDialog.ContentRendered, AddressOf ApplyTranslation
 
                     Case "Act.UI.Workflow.Dialogs.ManageWorkflowsDialog"
                         Dim manageDialog As ManageWorkflowsDialog = CType(source.RootVisual, ManageWorkflowsDialog)
-                        AddHandler CType(manageDialog, System.Windows.Window).ContentRendered, AddressOf ApplyTranslation
+                        AddHandler manageDialog.ContentRendered, AddressOf ApplyTranslation
 
                     Case "Act.UI.Workflow.Dialogs.SendEmailActivityEditorDialog"
                         Dim sendDialog As SendEmailActivityEditorDialog = CType(source.RootVisual, SendEmailActivityEditorDialog)
                         ' The title key is a fixed prefix plus the normalized root name.
-                        If LookupText("Schedule email: " & _currentRootName) IsNot Nothing Then CType(sendDialog, System.Windows.Window).Title = LookupText("Schedule email: " & _currentRootName)
-                        AddHandler CType(sendDialog, System.Windows.Window).ContentRendered, AddressOf ApplyTranslation
+                        If LookupText("Schedule email: " & _currentRootName) IsNot Nothing Then sendDialog.Title = LookupText("Schedule email: " & _currentRootName)
+                        AddHandler sendDialog.ContentRendered, AddressOf ApplyTranslation
 
                     Case "Act.UI.Workflow.Dialogs.ScheduleACTActivityEditorDialog"
                         Dim scheduleDialog As ScheduleACTActivityEditorDialog = CType(source.RootVisual, ScheduleACTActivityEditorDialog)
-                        If LookupText("Schedule workflow: " & _currentRootName) IsNot Nothing Then CType(scheduleDialog, System.Windows.Window).Title = LookupText("Schedule workflow: " & _currentRootName)
-                        AddHandler CType(scheduleDialog, System.Windows.Window).ContentRendered, AddressOf ApplyTranslation
+                        If LookupText("Schedule workflow: " & _currentRootName) IsNot Nothing Then scheduleDialog.Title = LookupText("Schedule workflow: " & _currentRootName)
+                        AddHandler scheduleDialog.ContentRendered, AddressOf ApplyTranslation
 
                     Case "Act.UI.Workflow.Dialogs.WorkflowEditorDialog"
                         Dim editorDialog As WorkflowEditorDialog = CType(source.RootVisual, WorkflowEditorDialog)
-                        If LookupText("Edit workflow: " & _currentRootName) IsNot Nothing Then CType(editorDialog, System.Windows.Window).Title = LookupText("Edit workflow: " & _currentRootName)
-                        AddHandler CType(editorDialog, System.Windows.Window).ContentRendered, AddressOf ApplyTranslation
+                        If LookupText("Edit workflow: " & _currentRootName) IsNot Nothing Then editorDialog.Title = LookupText("Edit workflow: " & _currentRootName)
+                        AddHandler editorDialog.ContentRendered, AddressOf ApplyTranslation
 
                     Case "System.Windows.Documents.AdornerDecorator"
                         Dim decorator As System.Windows.Documents.AdornerDecorator = CType(source.RootVisual, System.Windows.Documents.AdornerDecorator)
                         ' Both Loaded and Initialized are hooked, so ApplyTranslation can run more
                         ' than once for the same decorator.
-                        AddHandler CType(decorator, System.Windows.FrameworkElement).Loaded, AddressOf ApplyTranslation
-                        AddHandler CType(decorator, System.Windows.FrameworkElement).Initialized, AddressOf ApplyTranslation
+                        AddHandler decorator.Loaded, AddressOf ApplyTranslation
+                        AddHandler decorator.Initialized, AddressOf ApplyTranslation
 
                 End Select
 

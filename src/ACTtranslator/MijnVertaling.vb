@@ -30,9 +30,7 @@ Partial Public Class MijnVertaling
                 ' Unnamed children are keyed by a property read by name and normalized, so they
                 ' still get a key.
                 If child.Name = String.Empty Then
-                    Dim obj As Object = child
-
-                    Text = NormalizeText(CallByName(obj, StringResources.bytf(-1247059111), CallType.Get))
+                    Text = NormalizeText(CallByName(child, StringResources.bytf(-1247059111), CallType.Get))
                     TranslateControl(child, prefix & Text, child.Text)
                 Else
                     TranslateControl(child, prefix & child.Name, child.Text)
